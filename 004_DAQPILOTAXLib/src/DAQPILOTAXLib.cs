@@ -376,6 +376,57 @@ namespace DAQPILOTAXLib
 			this.Finalize();
 			GC.SuppressFinalize(this);
 		}
+
+		/// <summary>
+		/// Unadvises every sink that is left and releases the connection point. It never throws.
+		/// </summary>
+		public void Finalize()
+		{
+			try
+			{
+				if (m_ConnectionPoint != null)
+				{
+					foreach (_IDAQPilotEngineEvents_SinkHelper pSink in m_aEventSinkHelpers)
+					{
+						m_ConnectionPoint.Unadvise(pSink.m_dwCookie);
+					}
+					Marshal.ReleaseComObject(m_ConnectionPoint);
+				}
+			}
+			catch (Exception)
+			{
+			}
+		}
+
+		event _IDAQPilotEngineEvents_DAQPilotErrorEventHandler _IDAQPilotEngineEvents_Event.DAQPilotError
+		{
+			add { add_DAQPilotError(value); }
+			remove { remove_DAQPilotError(value); }
+		}
+
+		event _IDAQPilotEngineEvents_DataArrivalEventHandler _IDAQPilotEngineEvents_Event.DataArrival
+		{
+			add { add_DataArrival(value); }
+			remove { remove_DataArrival(value); }
+		}
+
+		event _IDAQPilotEngineEvents_UpdateDataEventHandler _IDAQPilotEngineEvents_Event.UpdateData
+		{
+			add { add_UpdateData(value); }
+			remove { remove_UpdateData(value); }
+		}
+
+		event _IDAQPilotEngineEvents_SendCompleteEventHandler _IDAQPilotEngineEvents_Event.SendComplete
+		{
+			add { add_SendComplete(value); }
+			remove { remove_SendComplete(value); }
+		}
+
+		event _IDAQPilotEngineEvents_TimerInterruptEventHandler _IDAQPilotEngineEvents_Event.TimerInterrupt
+		{
+			add { add_TimerInterrupt(value); }
+			remove { remove_TimerInterrupt(value); }
+		}
 	}
 	
 	//
@@ -456,6 +507,45 @@ namespace DAQPILOTAXLib
 		[DispId(20)]
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		public virtual extern void ShowPropertyPage();
+
+		public virtual extern event _IDAQPilotEngineEvents_DAQPilotErrorEventHandler DAQPilotError;
+
+		public virtual extern event _IDAQPilotEngineEvents_DataArrivalEventHandler DataArrival;
+
+		public virtual extern event _IDAQPilotEngineEvents_UpdateDataEventHandler UpdateData;
+
+		public virtual extern event _IDAQPilotEngineEvents_SendCompleteEventHandler SendComplete;
+
+		public virtual extern event _IDAQPilotEngineEvents_TimerInterruptEventHandler TimerInterrupt;
+}
+
+/// <summary>
+/// The engine's object as the program uses it: its methods and its events.
+/// </summary>
+[Guid("76A90292-45F2-47C5-8685-36841550290E")]
+[CoClass(typeof(DAQPilotClass))]
+[ComImport()]
+public interface DAQPilot : IDAQPilotEngine, _IDAQPilotEngineEvents_Event
+{
+}
+
+/// <summary>
+/// The engine's events as .NET events; each one is added and removed through the provider.
+/// </summary>
+[ComEventInterface(typeof(_IDAQPilotEngineEvents), typeof(_IDAQPilotEngineEvents_EventProvider))]
+[TypeLibType(TypeLibTypeFlags.FHidden)]
+[ComVisible(false)]
+public interface _IDAQPilotEngineEvents_Event
+{
+	event _IDAQPilotEngineEvents_DAQPilotErrorEventHandler DAQPilotError;
+
+	event _IDAQPilotEngineEvents_DataArrivalEventHandler DataArrival;
+
+	event _IDAQPilotEngineEvents_UpdateDataEventHandler UpdateData;
+
+	event _IDAQPilotEngineEvents_SendCompleteEventHandler SendComplete;
+
+	event _IDAQPilotEngineEvents_TimerInterruptEventHandler TimerInterrupt;
 }
 
 /// <summary>
