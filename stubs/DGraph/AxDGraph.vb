@@ -31,9 +31,9 @@ Public Class AxDGraph
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         e.Graphics.Clear(Color.Black)
-        Dim points = Math.Min(samples.Length \ channels, If(XAxis.ViewNumber > 0, XAxis.ViewNumber, Integer.MaxValue))
+        Dim span = If(XAxis.ViewNumber > 1, XAxis.ViewNumber, samples.Length \ channels)
+        Dim points = Math.Min(samples.Length \ channels, span)
         If points < 2 Then Return
-        Dim span = If(XAxis.ViewNumber > 1, XAxis.ViewNumber, points)
         Dim low = samples.Min(), high = samples.Max()
         If high = low Then high = low + 1
         Dim colors = {Color.Yellow, Color.Lime, Color.Cyan, Color.Magenta, Color.White}

@@ -7,7 +7,7 @@ Public Class Session
 
     Public ReadOnly Form As Form
     Public ReadOnly Messages As New List(Of String)
-    ''' <summary>Called with the property page before it closes.</summary>
+    ''' <summary>Called with the task that the property page shows, before the page closes.</summary>
     Public OnPropertyPage As Action(Of Object)
     Private ReadOnly card As New IO.StringWriter
     Private ReadOnly console As IO.TextWriter = System.Console.Out
@@ -49,6 +49,7 @@ Public Class Session
             If grid IsNot Nothing Then
                 OnPropertyPage?.Invoke(grid.SelectedObject)
             Else
+                ' Mono's message box keeps its text in this field.
                 Messages.Add(dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(dialog))
             End If
             dialog.Close()
