@@ -373,14 +373,20 @@ namespace DAQPILOTAXLib
 		/// </summary>
 		public void Dispose()
 		{
-			this.Finalize();
+			this.Cleanup();
 			GC.SuppressFinalize(this);
 		}
 
+		~_IDAQPilotEngineEvents_EventProvider()
+		{
+			Cleanup();
+		}
+
 		/// <summary>
-		/// Unadvises every sink that is left and releases the connection point. It never throws.
+		/// The finalizer's cleanup: unadvises every sink that is left and releases the connection
+		/// point. It never throws.
 		/// </summary>
-		public void Finalize()
+		void Cleanup()
 		{
 			try
 			{

@@ -1,4 +1,7 @@
+using System;
 using System.Collections.Generic;
+using System.Reflection;
+using System.Runtime.InteropServices;
 using DAQPILOTAXLib;
 using DAQPilotAX;
 using Xunit;
@@ -87,5 +90,18 @@ public class EventTests
 		engine.DAQPilotError -= Error;
 		engine.Start();
 		Assert.Equal(new[] { "error", "error", "error" }, heard);
+	}
+
+	[Fact]
+	public void DisposingAProviderUnadvisesItsHandlersOnly()
+	{
+		var events = (ComEventInterfaceAttribute)typeof(_IDAQPilotEngineEvents_Event).GetCustomAttributes(typeof(ComEventInterfaceAttribute), false)[0];
+		var provider = (_IDAQPilotEngineEvents_Event)Activator.CreateInstance(events.EventProvider, BindingFlags.Instance | BindingFlags.Public, null, new object[] { engine }, null);
+		provider.DAQPilotError += Error;
+		engine.DAQPilotError += Other;
+		((IDisposable)provider).Dispose();
+		AnalogInput();
+		engine.Start();
+		Assert.Equal(new[] { "other" }, heard);
 	}
 }
