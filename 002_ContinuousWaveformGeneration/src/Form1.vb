@@ -22,9 +22,10 @@ Public Class Form1
     Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
         MessageBox.Show("Start() the method will check the state of the properties,if the properties needs upgrading, it will call Config() method in internal procedure.")
 
-        DaqPilotEngine1.Start()
+        ' Reset before Start, which may fire UpdateData at once, so both buffers are filled anew.
         ' bIsChageBuffer is not reset, so either buffer may be filled first.
         nCounter = 0
+        DaqPilotEngine1.Start()
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -49,6 +49,12 @@ Public Class ProgramTests
             s.Pump(700)
             Assert.Equal(lines.Length, s.Printed().Length)
             Assert.Equal(2, s.Messages.Count)
+
+            s.OnPropertyPage = Sub(task) task.Channels = "0"
+            s.Click("btnSetting")
+            s.Click("btnStart")
+            s.Click("btnStop")
+            Assert.StartsWith("AO 1000 samples on ch 0: ", s.Printed()(lines.Length))
         End Using
     End Sub
 
