@@ -11,8 +11,12 @@ Public Class Form1
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         ' Refreshed on each update so a channel picked in the wizard shows here.
         vChNnm.Text = DaqPilotEngine1.EnabledChNumList(0)
-        ' CDbl throws if the box is empty or not a number, so nothing is written then.
-        DaqPilotEngine1.Write(CDbl(vValue.Text))
+        ' CDbl throws if the box is empty or not a number; that is shown and nothing is written.
+        Try
+            DaqPilotEngine1.Write(CDbl(vValue.Text))
+        Catch ex As InvalidCastException
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
 

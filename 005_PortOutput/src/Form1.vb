@@ -12,9 +12,15 @@ Public Class Form1
 
       ' Shows only the first enabled channel.
       vChNo.Text = DaqPilotEngine1.EnabledChNumList(0)
-      ' CType throws for text that isn't a whole number from 0 to 4294967295, so nothing is
-      ' written.
-      DaqPilotEngine1.Write(CType(vValue.Text, UInteger))
+      ' CType throws for text that isn't a whole number from 0 to 4294967295; that is shown and
+      ' nothing is written.
+      Try
+          DaqPilotEngine1.Write(CType(vValue.Text, UInteger))
+      Catch ex As InvalidCastException
+          MessageBox.Show(ex.Message)
+      Catch ex As OverflowException
+          MessageBox.Show(ex.Message)
+      End Try
 
   End Sub
 

@@ -16,8 +16,13 @@ Public Class Form1
         ' Re-read on each click so the label follows channel changes made in the wizard.
         vChNnm.Text = DaqPilotEngine1.EnabledChNumList(0)
 
-        ' CDbl parses with the current culture and throws on empty or non-numeric text.
-        DaqPilotEngine1.Write(CDbl(vValue.Text))
+        ' CDbl parses with the current culture and throws on empty or non-numeric text; that is
+        ' shown and nothing is written.
+        Try
+            DaqPilotEngine1.Write(CDbl(vValue.Text))
+        Catch ex As InvalidCastException
+            MessageBox.Show(ex.Message)
+        End Try
 
     End Sub
 

@@ -13,11 +13,11 @@ Public Class ProgramTests
             Assert.Equal({"AO ch0 = 4.5"}, s.Printed())
 
             s.Find(Of TextBox)("vValue").Text = ""
-            Assert.Throws(Of InvalidCastException)(Sub() s.Click("btnUpdate"))
+            s.Click("btnUpdate")
             s.Find(Of TextBox)("vValue").Text = "25"
             s.Click("btnUpdate")
             Assert.Single(s.Printed())
-            Assert.Equal({"The card can only output values from -10 to 10."}, s.Messages)
+            Assert.Equal({"Conversion from string """" to type 'Double' is not valid.", "The card can only output values from -10 to 10."}, s.Messages)
         End Using
     End Sub
 
@@ -29,11 +29,11 @@ Public Class ProgramTests
             Assert.Equal({"AO ch0 = -2.5"}, s.Printed())
 
             s.Find(Of TextBox)("vValue").Text = "x"
-            Assert.Throws(Of InvalidCastException)(Sub() s.Click("btnUpdate"))
+            s.Click("btnUpdate")
             s.Find(Of TextBox)("vValue").Text = "-25"
             s.Click("btnUpdate")
             Assert.Single(s.Printed())
-            Assert.Equal({"The card can only output values from -10 to 10."}, s.Messages)
+            Assert.Equal({"Conversion from string ""x"" to type 'Double' is not valid.", "The card can only output values from -10 to 10."}, s.Messages)
         End Using
     End Sub
 
@@ -83,8 +83,11 @@ Public Class ProgramTests
             s.Click("btnUpdate")
             Assert.Equal({"DO port0 = 255"}, s.Printed())
             s.Find(Of TextBox)("vValue").Text = "abc"
-            Assert.Throws(Of InvalidCastException)(Sub() s.Click("btnUpdate"))
+            s.Click("btnUpdate")
+            s.Find(Of TextBox)("vValue").Text = "-1"
+            s.Click("btnUpdate")
             Assert.Single(s.Printed())
+            Assert.Equal({"Conversion from string ""abc"" to type 'UInteger' is not valid.", "Arithmetic operation resulted in an overflow."}, s.Messages)
         End Using
     End Sub
 
@@ -95,8 +98,9 @@ Public Class ProgramTests
             s.Click("btnUpdate")
             Assert.Equal({"DO port0 = 1"}, s.Printed())
             s.Find(Of TextBox)("vValue").Text = "300"
-            Assert.Throws(Of OverflowException)(Sub() s.Click("btnUpdate"))
+            s.Click("btnUpdate")
             Assert.Single(s.Printed())
+            Assert.Equal({"Arithmetic operation resulted in an overflow."}, s.Messages)
         End Using
     End Sub
 
