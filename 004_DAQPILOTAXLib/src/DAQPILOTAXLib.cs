@@ -106,13 +106,10 @@ namespace DAQPILOTAXLib
 		
 		private void Init()
 		{
-			System.Runtime.InteropServices.ComTypes.IConnectionPoint pCP = null;
-			// This GUID must equal the Guid attribute on _IDAQPilotEngineEvents;
-			// FindConnectionPoint looks up the engine's connection point for that source
-			// interface, and changing one without the other breaks every event subscription.
-			Guid g = new Guid(0xE1EE88C8, 0x4BFD, 0x4D56, 0xBE, 0x5C, 0x70, 0x85, 0xF7, 0xEE, 0x8B, 0xB2);
-			m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-			m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)pCP;
+			// FindConnectionPoint looks up the engine's connection point for the source interface
+			// by the Guid attribute on _IDAQPilotEngineEvents.
+			Guid g = typeof(_IDAQPilotEngineEvents).GUID;
+			m_ConnectionPointContainer.FindConnectionPoint(ref g, out m_ConnectionPoint);
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 
@@ -134,11 +131,9 @@ namespace DAQPILOTAXLib
 				// every sink for every event. The sink forwards only the one delegate set here and
 				// drops the others because they stay null.
 				_IDAQPilotEngineEvents_SinkHelper pSink = new _IDAQPilotEngineEvents_SinkHelper();
-				int dwCookie = 0;
-				m_ConnectionPoint.Advise(pSink, out dwCookie);
 				// The cookie is kept on the sink so that remove_* can Unadvise exactly this
 				// subscription.
-				pSink.m_dwCookie = dwCookie;
+				m_ConnectionPoint.Advise(pSink, out pSink.m_dwCookie);
 				pSink.m_DAQPilotErrorDelegate = pDelegate;
 				m_aEventSinkHelpers.Add(pSink);
 			}
@@ -191,9 +186,7 @@ namespace DAQPILOTAXLib
 					Init();
 				}
 				_IDAQPilotEngineEvents_SinkHelper pSink = new _IDAQPilotEngineEvents_SinkHelper();
-				int dwCookie = 0;
-				m_ConnectionPoint.Advise(pSink, out dwCookie);
-				pSink.m_dwCookie = dwCookie;
+				m_ConnectionPoint.Advise(pSink, out pSink.m_dwCookie);
 				pSink.m_DataArrivalDelegate = pDelegate;
 				m_aEventSinkHelpers.Add(pSink);
 			}
@@ -235,9 +228,7 @@ namespace DAQPILOTAXLib
 					Init();
 				}
 				_IDAQPilotEngineEvents_SinkHelper pSink = new _IDAQPilotEngineEvents_SinkHelper();
-				int dwCookie = 0;
-				m_ConnectionPoint.Advise(pSink, out dwCookie);
-				pSink.m_dwCookie = dwCookie;
+				m_ConnectionPoint.Advise(pSink, out pSink.m_dwCookie);
 				pSink.m_UpdateDataDelegate = pDelegate;
 				m_aEventSinkHelpers.Add(pSink);
 			}
@@ -279,9 +270,7 @@ namespace DAQPILOTAXLib
 					Init();
 				}
 				_IDAQPilotEngineEvents_SinkHelper pSink = new _IDAQPilotEngineEvents_SinkHelper();
-				int dwCookie = 0;
-				m_ConnectionPoint.Advise(pSink, out dwCookie);
-				pSink.m_dwCookie = dwCookie;
+				m_ConnectionPoint.Advise(pSink, out pSink.m_dwCookie);
 				pSink.m_SendCompleteDelegate = pDelegate;
 				m_aEventSinkHelpers.Add(pSink);
 			}
@@ -323,9 +312,7 @@ namespace DAQPILOTAXLib
 					Init();
 				}
 				_IDAQPilotEngineEvents_SinkHelper pSink = new _IDAQPilotEngineEvents_SinkHelper();
-				int dwCookie = 0;
-				m_ConnectionPoint.Advise(pSink, out dwCookie);
-				pSink.m_dwCookie = dwCookie;
+				m_ConnectionPoint.Advise(pSink, out pSink.m_dwCookie);
 				pSink.m_TimerInterruptDelegate = pDelegate;
 				m_aEventSinkHelpers.Add(pSink);
 			}
