@@ -9,10 +9,10 @@ Public Class Form1
     Private Sub DaqPilotEngine1_DataArrival(ByVal sender As Object, ByVal e As adlink.daqpilot.engine.v1.DAQPilotEngine.DAQPilotDataEventArgs) Handles DaqPilotEngine1.DataArrival
         Dim vStr As String
         Dim i, j As Int16
-        Dim ScanNumber, Scan, BufferScans As Long
+        Dim ScanNumber, BufferScans As Long
         ' Data holds scans back to back, one sample per enabled channel, so scans = samples /
         ' channels; 4000 samples on 4 channels give 1000 scans.
-        BufferScans = (UBound(e.Data) + 1) / CDbl(e.NumberOfChannel)
+        BufferScans = (UBound(e.Data) + 1) / e.NumberOfChannel
 
         '---Plot data of the buffer on graphic window---
         DGraph1.PlotGraphs(e.Data, e.NumberOfChannel)
@@ -35,22 +35,22 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim list As String
-        Dim dataList As Object
-        Dim epvNum As Integer
+        Dim headStr As String
+        Dim enabledChNumList As Object
+        Dim i As Integer
 
         '*** Create column header of ListView component for displaying data ***
         vDataList.Columns.Clear()
 
         '*** Get enabled channels information from DAQPilotEngine component ***
-        dataList = DaqPilotEngine1.EnabledChNumList
+        enabledChNumList = DaqPilotEngine1.EnabledChNumList
 
         ' The row number column comes first, so channel j lands in column j + 1.
         vDataList.Columns.Add("No", 60)
-        For epvNum = 0 To UBound(dataList)
-            list = "Ch " & dataList(epvNum)
-            vDataList.Columns.Add(list, 100)
-        Next epvNum
+        For i = 0 To UBound(enabledChNumList)
+            headStr = "Ch " & enabledChNumList(i)
+            vDataList.Columns.Add(headStr, 100)
+        Next i
     End Sub
 
     Private Sub DaqPilotEngine1_DAQPilotError(ByVal sender As Object, ByVal e As adlink.daqpilot.engine.v1.DAQPilotEngine.DAQPilotErrorEventArgs) Handles DaqPilotEngine1.DAQPilotError
