@@ -30,7 +30,6 @@ Public Class Form1
         Dim enabledChNumList As Object
         vDataList.Columns.Clear()
         enabledChNumList = DaqPilotEngine1.EnabledChNumList
-        vDataList.Columns.Clear()
         ' Channel columns follow in enabled order, matching the sub-item order added in
         ' DataArrival.
         vDataList.Columns.Add("No", 60)
@@ -48,7 +47,7 @@ Public Class Form1
     Private Sub DaqPilotEngine1_DataArrival(ByVal sender As Object, ByVal e As DAQPilotEngine.DAQPilotDataEventArgs) Handles DaqPilotEngine1.DataArrival
         Dim i, j As Int16
         Dim numOfPoint As Int64
-        Dim vinitemp As String
+        Dim vStr As String
         Dim num As Long
 
         ' e.Data holds the samples interleaved by channel, so its length divided by the channel
@@ -69,13 +68,13 @@ Public Class Form1
 
         vDataList.Items.Clear()
         For i = 0 To num - 1
-            vinitemp = CInt(i)
-            vDataList.Items.Add(vinitemp)
+            vStr = i
+            vDataList.Items.Add(vStr)
             For j = 0 To e.NumberOfChannel - 1
                 ' Sample i of channel j sits at i * channels + j, e.g. sample 2 of channel 1 with
                 ' 4 channels is index 9.
-                vinitemp = e.Data(i * e.NumberOfChannel + j)
-                vDataList.Items((i)).SubItems().Add(vinitemp)
+                vStr = e.Data(i * e.NumberOfChannel + j)
+                vDataList.Items((i)).SubItems().Add(vStr)
             Next
         Next
 
