@@ -39,16 +39,15 @@ Public Class Form1
         ' bIsChageBuffer. Later calls rewrite the stored arrays unchanged.
         If nCounter < 2 Then
 
-            Dim i, j, k, nPoints As Long
-            Dim d As Double
+            Dim i, k, nPoints As Long
+            Dim dAmplitude As Double
             ' e.Data is interleaved by channel, so 2000 values over 2 channels gives 1000 points
             ' per channel.
             nPoints = CLng((UBound(e.Data) + 1) / (e.NumberOfChannel))
             nCounter = nCounter + 1
-            j = nPoints
-            d = 5
+            dAmplitude = 5
 
-            For i = 0 To j - 1
+            For i = 0 To nPoints - 1
                 For k = 0 To e.NumberOfChannel - 1
 
                     ' Interleaved index, e.g. point 3 of channel 1 with 2 channels is 3*2+1 = 7.
@@ -58,17 +57,17 @@ Public Class Form1
                         ' Since k < NumberOfChannel, this tests k <> 0. Channel 0 gets the sine
                         ' here and the ramp in the other buffer.
                         If k Mod e.NumberOfChannel <> 0 Then
-                            ' Ramp from -5 at i=0 up to just under +5 at i=j-1.
-                            e.Data(m) = (-1 * d) + (2 * i * d / j)
+                            ' Ramp from -5 at i=0 up to just under +5 at i=nPoints-1.
+                            e.Data(m) = (-1 * dAmplitude) + (2 * i * dAmplitude / nPoints)
                         Else
-                            e.Data(m) = Math.Sin(i / j * 2 * 3.14159) * d
+                            e.Data(m) = Math.Sin(i / nPoints * 2 * 3.14159) * dAmplitude
 
                         End If
                     Else
                         If k Mod e.NumberOfChannel <> 0 Then
-                            e.Data(m) = Math.Sin(i / j * 2 * 3.14159) * d
+                            e.Data(m) = Math.Sin(i / nPoints * 2 * 3.14159) * dAmplitude
                         Else
-                            e.Data(m) = (-1 * d) + (2 * i * d / j)
+                            e.Data(m) = (-1 * dAmplitude) + (2 * i * dAmplitude / nPoints)
 
                         End If
                     End If
