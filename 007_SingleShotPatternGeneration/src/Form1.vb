@@ -39,13 +39,11 @@ Public Class Form1
         vDataList.Items.Clear()
         Dim tempamp As Double
         Dim amp As Double
-        Dim count As Long
         Dim size As Long
 
         ' Dividing i by the element count makes the buffer hold exactly one cycle. An empty buffer
         ' skips both loops.
         size = UBound(e.Data) + 1
-        count = size
 
         ' The buffer's element type is checked by name. Other types skip both loops and are
         ' written back unchanged.
@@ -54,7 +52,7 @@ Public Class Form1
                 amp = &H7FFF
                 ' Adding 1 keeps the sine at zero or above, so the result spans 0 to 2*amp. For
                 ' example, i=0 gives 32767 and the peak is 65534, which still fits in UInt16.
-                tempamp = (Math.Sin(i / count * 2 * 3.14159) + 1) * amp
+                tempamp = (Math.Sin(i / size * 2 * 3.14159) + 1) * amp
                 e.Data(i) = Convert.ToUInt32(tempamp)
                 If i < 10 Then vDataList.Items.Add(e.Data(i))
             Next
@@ -64,7 +62,7 @@ Public Class Form1
                 amp = &H7FFFFFFF
                 ' Same scaling with amp 2147483647, so the peak is 4294967294, which fits in
                 ' UInt32.
-                tempamp = (Math.Sin(Convert.ToDouble(i) / Convert.ToDouble(count) * 2 * 3.14159) + 1) * amp
+                tempamp = (Math.Sin(i / size * 2 * 3.14159) + 1) * amp
                 e.Data(i) = Convert.ToUInt32(tempamp)
                 If i < 10 Then vDataList.Items.Add(e.Data(i))
             Next

@@ -52,7 +52,7 @@ Public Class Form1
                 ' NumCH is always below the channel count, so only channel 0 gets the sine.
                 If NumCH Mod (e.NumberOfChannel) = 0 Then
                     ' One full sine period spans the buffer, between -5 and +5.
-                    e.Data(Idx2) = Math.Sin(idx / CDbl(SamplePerCHPerCycle) * 2 * 3.14159) * Amplitude
+                    e.Data(Idx2) = Math.Sin(idx / SamplePerCHPerCycle * 2 * 3.14159) * Amplitude
                 Else
                     ' The ramp starts at -5 and climbs by 10 / samples per step, so with 1000
                     ' samples sample 500 is 0.

@@ -52,13 +52,11 @@ Public Class Form1
             Dim dTemp As Double
 
             Dim nSizeOfBuf As Long
-            Dim nTotalNum As Long
 
             nSizeOfBuf = UBound(e.Data) + 1
 
             Dim dataType As Type = e.Data.GetType
 
-            nTotalNum = nSizeOfBuf
             ' Buffers of any other element type are left unfilled but are still cached and
             ' written.
             If dataType.ToString = "System.UInt16[]" Then
@@ -67,11 +65,11 @@ Public Class Form1
 
 
                     If bIsChageBuffer = False Then
-                        dTemp = -1.0 * dAmplitude + 2.0 * nIndex * dAmplitude / nTotalNum
+                        dTemp = -1.0 * dAmplitude + 2.0 * nIndex * dAmplitude / nSizeOfBuf
                     Else
                         ' This draws one full sine period across the buffer. Index N/4 gives about
                         ' +32767, which is stored near 65534.
-                        dTemp = Math.Sin(CDbl(nIndex) / CDbl(nTotalNum) * 2 * 3.14159) * dAmplitude
+                        dTemp = Math.Sin(nIndex / nSizeOfBuf * 2 * 3.14159) * dAmplitude
                     End If
 
                     ' Adding 32767 shifts the signed wave into the unsigned range. For example,
@@ -85,9 +83,9 @@ Public Class Form1
                     dAmplitude = 2147483647
 
                     If bIsChageBuffer = False Then
-                        dTemp = -1.0 * dAmplitude + 2.0 * nIndex * dAmplitude / nTotalNum
+                        dTemp = -1.0 * dAmplitude + 2.0 * nIndex * dAmplitude / nSizeOfBuf
                     Else
-                        dTemp = Math.Sin(CDbl(nIndex) / CDbl(nTotalNum) * 2 * 3.14159) * dAmplitude
+                        dTemp = Math.Sin(nIndex / nSizeOfBuf * 2 * 3.14159) * dAmplitude
                     End If
 
                     e.Data(nIndex) = 2147483647 + dTemp
