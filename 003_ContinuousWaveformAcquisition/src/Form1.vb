@@ -45,7 +45,7 @@ Public Class Form1
         '*** Get enabled channels information from DAQPilotEngine component ***
         enabledChNumList = DaqPilotEngine1.EnabledChNumList
 
-        ' The row number column comes first, so channel j lands in column j + 1.
+        ' The row number column comes first, so channel i lands in column i + 1.
         vDataList.Columns.Add("No", 60)
         For i = 0 To UBound(enabledChNumList)
             headStr = "Ch " & enabledChNumList(i)
